@@ -1,0 +1,90 @@
+Public Class ucSelFont
+        Public Overrides Property Text() As String
+            Get
+                Return xText
+            End Get
+            Set(ByVal value As String)
+                xText = value
+                Invalidate()
+            End Set
+        End Property
+        ''' <summary>
+        ''' This is the size passed to SelFnt, not the 24 points the sample uses.
+        ''' </summary>
+        Public ReadOnly Property FntSize() As Single
+
+            Get
+                Return xSze
+            End Get
+        End Property
+        Public Property SelFnt() As Font
+            Get
+                Return xFnt
+            End Get
+            Set(ByVal value As Font)
+                ' The sample is always drawn at 24 points, whatever the chosen size, while the
+                ' chosen size is kept for the caption and FntSize. For example, 10pt Arial Bold
+                ' draws as 24pt Arial Bold, captioned "Arial (10) Bold".
+                xFnt = New Font(value.Name, 24, value.Style)
+                xSze = value.Size
+                Invalidate()
+
+            End Set
+        End Property
+        Public Property TextColor() As Drawing.Color
+            Get
+                Return xFr
+            End Get
+            Set(ByVal value As Drawing.Color)
+                xFr = value
+                Invalidate()
+            End Set
+        End Property
+        Public Property BGColor() As Color
+            Get
+                Return xBk
+            End Get
+            Set(ByVal value As Color)
+                xBk = value
+                Invalidate()
+            End Set
+        End Property
+
+    Private xText As String
+    Private xFnt As Font
+    Private xShw As Boolean
+    Private xSze As Single
+    Private xBk As Color
+    Private xFr As Color
+    Private Rx As Rectangle
+    Private sFc As StringFormat
+    Private mTp As Integer
+
+    ''' <summary>
+    ''' The control disposes itself, so callers must not use it after a double-click.
+    ''' </summary>
+    Private Sub ucSelFont_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.DoubleClick
+        Me.Hide()
+
+        Dispose()
+    End Sub
+
+    ''' <summary>
+    ''' SelFnt must be set before the first paint, because the caption reads xFnt.
+    ''' </summary>
+    Private Sub ucSelFont_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles Me.Paint
+        BackColor = xBk
+
+        e.Graphics.DrawString(xFnt.Name.ToString & " (" & xSze & ") " & xFnt.Style.ToString(), New Font("Arial", 8, FontStyle.Regular), New SolidBrush(xFr), 0, 0)
+        e.Graphics.DrawString(xText, xFnt, New SolidBrush(xFr), Rx, sFc)
+
+    End Sub
+
+    Private Sub ucSelFont_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.MouseEnter
+        BackColor = Color.FromArgb(255, 255, 225, 255)
+    End Sub
+
+    Private Sub ucSelFont_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.MouseLeave
+        BackColor = xBk
+    End Sub
+End Class
