@@ -46,7 +46,7 @@ Public Class ucSelFont
             End Get
             Set(ByVal value As Color)
                 xBk = value
-                Invalidate()
+                BackColor = xBk
             End Set
         End Property
 
@@ -73,11 +73,19 @@ Public Class ucSelFont
     ''' SelFnt must be set before the first paint, because the caption reads xFnt.
     ''' </summary>
     Private Sub ucSelFont_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles Me.Paint
-        BackColor = xBk
-
         e.Graphics.DrawString(xFnt.Name.ToString & " (" & xSze & ") " & xFnt.Style.ToString(), New Font("Arial", 8, FontStyle.Regular), New SolidBrush(xFr), 0, 0)
         e.Graphics.DrawString(xText, xFnt, New SolidBrush(xFr), Rx, sFc)
 
+    End Sub
+
+    ''' <summary>
+    ''' Lays the sample out in the box below the caption line, which is mTp pixels high.
+    ''' </summary>
+    Private Sub ucSelFont_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Resize
+        mTp = New Font("Arial", 8, FontStyle.Regular).Height
+        Rx = New Rectangle(0, mTp, ClientSize.Width, ClientSize.Height - mTp)
+        sFc = New StringFormat(StringFormatFlags.NoWrap)
+        Invalidate()
     End Sub
 
     Private Sub ucSelFont_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.MouseEnter
