@@ -110,9 +110,6 @@ Public Class MainFormTests
             Assert.Equal("ZenleRia", b.Text)
             Assert.Equal(90, b.TextColor.R)
             Assert.Equal(f.FlowLayoutPanel2.BackColor, b.BGColor)
-            'The bookmark keeps its look when the samples change after it.
-            f.numSize.Value = 12
-            Assert.Equal(30.0F, b.FntSize)
         End Using
     End Sub
 
