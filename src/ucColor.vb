@@ -41,6 +41,8 @@ Public Class ucColor
 
         ' Add any initialization after the InitializeComponent() call.
         Loaded = True
+        ' The resize during InitializeComponent built no spectrum, so build it for the designed size.
+        picRng_Resize(picRng, EventArgs.Empty)
         ' Loaded is already True here, so this runs after the layout-time resize and paint
         ' handlers have been skipped.
         optFore.PerformClick()

@@ -202,4 +202,16 @@ Public Class MainFormTests
             Assert.Equal(f.BackColor, f.FlowLayoutPanel2.BackColor)
         End Using
     End Sub
+
+    <Fact>
+    Public Sub SpectrumIsPaintedAtTheColourPanelsDesignedSize()
+        Using host As New Form, c As New renreFen.ucColor
+            host.Controls.Add(c)
+            host.Show()
+            Application.DoEvents()
+            Dim shot As New Bitmap(c.picRng.Width, c.picRng.Height)
+            c.picRng.DrawToBitmap(shot, c.picRng.ClientRectangle)
+            Assert.Equal(Color.FromArgb(255, 0, 0, 0), shot.GetPixel(1, c.picRng.Height - 1))
+        End Using
+    End Sub
 End Class
