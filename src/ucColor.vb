@@ -197,18 +197,21 @@ Public Class ucColor
     Private Sub picB_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles picB.Resize
         ' Rebuilt on every resize so the gradient spans the new client area, from black to full
         ' blue.
+        If picB.Width <= 0 Then Exit Sub 'no gradient fits a bar shrunk to no width
         xBb = New System.Drawing.Drawing2D.LinearGradientBrush(picB.ClientRectangle, _
             Color.FromArgb(255, 0, 0, 0), Color.FromArgb(255, 0, 0, 255), 0)
         picB.Invalidate()
     End Sub
 
     Private Sub picG_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles picG.Resize
+        If picG.Width <= 0 Then Exit Sub 'no gradient fits a bar shrunk to no width
         xGb = New System.Drawing.Drawing2D.LinearGradientBrush(picG.ClientRectangle, _
         Color.FromArgb(255, 0, 0, 0), Color.FromArgb(255, 0, 255, 0), 0)
         picG.Invalidate()
     End Sub
 
     Private Sub picR_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles picR.Resize
+        If picR.Width <= 0 Then Exit Sub 'no gradient fits a bar shrunk to no width
         xRb = New System.Drawing.Drawing2D.LinearGradientBrush(picR.ClientRectangle, _
         Color.FromArgb(255, 0, 0, 0), Color.FromArgb(255, 255, 0, 0), 0)
         picR.Invalidate()
@@ -229,8 +232,8 @@ Public Class ucColor
         Dim xMidPxl As Integer = picRng.Height \ 2
 
         ' Until the constructor sets Loaded, the resize fired during InitializeComponent builds no
-        ' bitmap.
-        If Loaded Then
+        ' bitmap; nor does a box shrunk to no width.
+        If Loaded And picRng.Width > 0 Then
             Img = New Bitmap(picRng.Width, picRng.Height)
             Do
                 'CPos grows until it reaches the width of the pic

@@ -204,7 +204,7 @@ Public Class MainFormTests
     End Sub
 
     <Fact>
-    Public Sub SpectrumIsPaintedAtTheColourPanelsDesignedSize()
+    Public Sub SpectrumIsPaintedAtTheColourPanelsDesignedSizeAndSurvivesShrinking()
         Using host As New Form, c As New renreFen.ucColor
             host.Controls.Add(c)
             host.Show()
@@ -212,6 +212,8 @@ Public Class MainFormTests
             Dim shot As New Bitmap(c.picRng.Width, c.picRng.Height)
             c.picRng.DrawToBitmap(shot, c.picRng.ClientRectangle)
             Assert.Equal(Color.FromArgb(255, 0, 0, 0), shot.GetPixel(1, c.picRng.Height - 1))
+            c.Width = 40
+            Assert.Equal(0, c.picRng.Width)
         End Using
     End Sub
 End Class
