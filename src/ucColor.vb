@@ -84,7 +84,7 @@ Public Class ucColor
     Private Sub picR_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles picR.Paint
         'time to paint picR
         If Not Loaded Then Exit Sub
-        e.Graphics.FillRectangle(xRb, picB.ClientRectangle)
+        e.Graphics.FillRectangle(xRb, picR.ClientRectangle)
         e.Graphics.DrawLine(Pens.White, xRPos, 0, xRPos, picR.Height)
     End Sub
 
