@@ -138,6 +138,7 @@ Public Class MainForm
         Else
             lblT4.Visible = False
         End If
+        newFamily.Dispose()
     End Sub
 
     Private Sub numSize_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles numSize.ValueChanged

@@ -184,6 +184,7 @@ Public Class ucColor
 
         ' Read the pixel at the given position.
         Try : xClr = bm.GetPixel(x, y) : Catch : End Try
+        g.Dispose() : bm.Dispose()
 
         'Return the new color
         Return xClr
@@ -198,6 +199,7 @@ Public Class ucColor
         ' Rebuilt on every resize so the gradient spans the new client area, from black to full
         ' blue.
         If picB.Width <= 0 Then Exit Sub 'no gradient fits a bar shrunk to no width
+        If xBb IsNot Nothing Then xBb.Dispose()
         xBb = New System.Drawing.Drawing2D.LinearGradientBrush(picB.ClientRectangle, _
             Color.FromArgb(255, 0, 0, 0), Color.FromArgb(255, 0, 0, 255), 0)
         picB.Invalidate()
@@ -205,6 +207,7 @@ Public Class ucColor
 
     Private Sub picG_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles picG.Resize
         If picG.Width <= 0 Then Exit Sub 'no gradient fits a bar shrunk to no width
+        If xGb IsNot Nothing Then xGb.Dispose()
         xGb = New System.Drawing.Drawing2D.LinearGradientBrush(picG.ClientRectangle, _
         Color.FromArgb(255, 0, 0, 0), Color.FromArgb(255, 0, 255, 0), 0)
         picG.Invalidate()
@@ -212,6 +215,7 @@ Public Class ucColor
 
     Private Sub picR_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles picR.Resize
         If picR.Width <= 0 Then Exit Sub 'no gradient fits a bar shrunk to no width
+        If xRb IsNot Nothing Then xRb.Dispose()
         xRb = New System.Drawing.Drawing2D.LinearGradientBrush(picR.ClientRectangle, _
         Color.FromArgb(255, 0, 0, 0), Color.FromArgb(255, 255, 0, 0), 0)
         picR.Invalidate()
@@ -234,6 +238,7 @@ Public Class ucColor
         ' Until the constructor sets Loaded, the resize fired during InitializeComponent builds no
         ' bitmap; nor does a box shrunk to no width.
         If Loaded And picRng.Width > 0 Then
+            If Img IsNot Nothing Then Img.Dispose()
             Img = New Bitmap(picRng.Width, picRng.Height)
             Do
                 'CPos grows until it reaches the width of the pic

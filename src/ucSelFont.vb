@@ -25,7 +25,9 @@ Public Class ucSelFont
                 ' The sample is always drawn at 24 points, whatever the chosen size, while the
                 ' chosen size is kept for the caption and FntSize. For example, 10pt Arial Bold
                 ' draws as 24pt Arial Bold, captioned "Arial (10) Bold".
+                Dim xOld As Font = xFnt
                 xFnt = New Font(value.Name, 24, value.Style)
+                If xOld IsNot Nothing Then xOld.Dispose()
                 xSze = value.Size
                 Invalidate()
 
@@ -73,8 +75,10 @@ Public Class ucSelFont
     ''' SelFnt must be set before the first paint, because the caption reads xFnt.
     ''' </summary>
     Private Sub ucSelFont_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles Me.Paint
-        e.Graphics.DrawString(xFnt.Name.ToString & " (" & xSze & ") " & xFnt.Style.ToString(), New Font("Arial", 8, FontStyle.Regular), New SolidBrush(xFr), 0, 0)
-        e.Graphics.DrawString(xText, xFnt, New SolidBrush(xFr), Rx, sFc)
+        Dim xCap As New Font("Arial", 8, FontStyle.Regular), xBr As New SolidBrush(xFr)
+        e.Graphics.DrawString(xFnt.Name.ToString & " (" & xSze & ") " & xFnt.Style.ToString(), xCap, xBr, 0, 0)
+        e.Graphics.DrawString(xText, xFnt, xBr, Rx, sFc)
+        xCap.Dispose() : xBr.Dispose()
 
     End Sub
 
@@ -82,7 +86,9 @@ Public Class ucSelFont
     ''' Lays the sample out in the box below the caption line, which is mTp pixels high.
     ''' </summary>
     Private Sub ucSelFont_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Resize
-        mTp = New Font("Arial", 8, FontStyle.Regular).Height
+        Dim xCap As New Font("Arial", 8, FontStyle.Regular)
+        mTp = xCap.Height : xCap.Dispose()
+        If sFc IsNot Nothing Then sFc.Dispose()
         Rx = New Rectangle(0, mTp, ClientSize.Width, ClientSize.Height - mTp)
         sFc = New StringFormat(StringFormatFlags.NoWrap)
         Invalidate()
