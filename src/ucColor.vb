@@ -88,10 +88,7 @@ Public Class ucColor
         e.Graphics.DrawLine(Pens.White, xRPos, 0, xRPos, picR.Height)
     End Sub
 
-    ''' <summary>
-    ''' Handles picFore only.
-    ''' </summary>
-    Private Sub picSel_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles picFore.Paint
+    Private Sub picFore_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles picFore.Paint
         e.Graphics.Clear(xFore)
     End Sub
 
