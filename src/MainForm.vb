@@ -148,7 +148,7 @@ Public Class MainForm
     Private Function FontText(ByVal xFnt As Font) As String
         ' Multiple styles print as a list, for example "Arial (30)" then "Bold, Underline" on the
         ' next line.
-        Return xFnt.Name.ToString() & " (" & xFnt.Size & ")" & vbCrLf & xFnt.Style.ToString()
+        Return xFnt.Name & " (" & xFnt.Size & ")" & vbCrLf & xFnt.Style.ToString()
     End Function
 
     Private Sub lnkLbl_LinkClicked(ByVal sender As Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles lnkLbl.LinkClicked

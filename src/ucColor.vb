@@ -164,7 +164,7 @@ Public Class ucColor
 
     Private Sub picRng_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles picRng.Paint
         'paints the color range
-        e.Graphics.DrawImage(CType(Img, Image), 0, 0)
+        e.Graphics.DrawImage(Img, 0, 0)
     End Sub
 
     ''' <summary>
@@ -274,9 +274,9 @@ Public Class ucColor
                     'And draw the gradient pics
                     For X = 0 To xMidPxl
                         Img.SetPixel(CPos, X, Color.FromArgb( _
-                        CInt(255 - CInt(((255.0! - R) / xMidPxl * X))), _
-                            CInt(255 - CInt(((255.0! - G) / xMidPxl * X))), _
-                            CInt(255 - CInt(((255.0! - B) / xMidPxl * X))) _
+                        255 - CInt((255.0! - R) / xMidPxl * X), _
+                            255 - CInt((255.0! - G) / xMidPxl * X), _
+                            255 - CInt((255.0! - B) / xMidPxl * X) _
                             ))
                     Next
                     For X = 0 To xMidPxl

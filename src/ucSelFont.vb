@@ -76,7 +76,7 @@ Public Class ucSelFont
     ''' </summary>
     Private Sub ucSelFont_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles Me.Paint
         Dim xCap As New Font("Arial", 8, FontStyle.Regular), xBr As New SolidBrush(xFr)
-        e.Graphics.DrawString(xFnt.Name.ToString & " (" & xSze & ") " & xFnt.Style.ToString(), xCap, xBr, 0, 0)
+        e.Graphics.DrawString(xFnt.Name & " (" & xSze & ") " & xFnt.Style.ToString(), xCap, xBr, 0, 0)
         e.Graphics.DrawString(xText, xFnt, xBr, Rx, sFc)
         xCap.Dispose() : xBr.Dispose()
 
