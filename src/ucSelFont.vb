@@ -88,9 +88,8 @@ Public Class ucSelFont
     Private Sub ucSelFont_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Resize
         Dim xCap As New Font("Arial", 8, FontStyle.Regular)
         mTp = xCap.Height : xCap.Dispose()
-        If sFc IsNot Nothing Then sFc.Dispose()
         Rx = New Rectangle(0, mTp, ClientSize.Width, ClientSize.Height - mTp)
-        sFc = New StringFormat(StringFormatFlags.NoWrap)
+        If sFc Is Nothing Then sFc = New StringFormat(StringFormatFlags.NoWrap)
         Invalidate()
     End Sub
 
